@@ -81,9 +81,9 @@ Public Class frmKeyMap
     ''' Every KeyUp handler below follows this pattern, each with its own box, INI key and field.
     ''' </summary>
     Private Sub txtBump1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump1.KeyUp
-        ' Releasing Shift alone, or PrintScreen, only beeps. The box, the INI entry and the field
-        ' all keep their current value.
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        ' Releasing Shift, Ctrl or Alt alone, or PrintScreen, only beeps. The box, the INI entry and
+        ' the field all keep their current value.
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -100,7 +100,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBlack_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBlack.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -111,7 +111,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump10_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump10.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -122,7 +122,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump11_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump11.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -133,7 +133,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump12_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump12.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -144,7 +144,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump13_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump13.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -155,7 +155,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump14_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump14.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -166,7 +166,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump15_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump15.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -177,7 +177,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump2_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump2.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -188,7 +188,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump3_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump3.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -200,7 +200,7 @@ Public Class frmKeyMap
 
 
     Private Sub txtBump4_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump4.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -211,7 +211,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump5_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump5.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -222,7 +222,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump6_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump6.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -233,7 +233,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump7_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump7.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -244,7 +244,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump8_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump8.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -255,7 +255,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtBump9_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtBump9.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -266,7 +266,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtTimeUp_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTimeUp.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -277,7 +277,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtTimeDown_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtTimeDown.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -288,7 +288,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtPatch_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPatch.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -299,7 +299,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtAutoFade_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtAutoFade.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -310,7 +310,7 @@ Public Class frmKeyMap
     End Sub
 
     Private Sub txtExit_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtExit.KeyUp
-        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Then
+        If e.KeyData = Keys.PrintScreen Or e.KeyData = Keys.ShiftKey Or e.KeyData = Keys.ControlKey Or e.KeyData = Keys.Menu Then
             SystemSounds.Beep.Play()
             Exit Sub
         End If
@@ -330,30 +330,30 @@ Public Class frmKeyMap
 
     ''' <summary>
     ''' Clears every box whose text equals the new key name, including the box that is about to
-    ''' receive it. Only the boxes change here; the INI file and the Map fields keep their values.
+    ''' receive it, together with its INI entry and its Map field.
     ''' </summary>
     Private Sub CheckValues(ByVal key As String)
-        If txtBlack.Text = key Then txtBlack.Text = ""
-        If txtPatch.Text = key Then txtPatch.Text = ""
-        If txtTimeUp.Text = key Then txtTimeUp.Text = ""
-        If txtTimeDown.Text = key Then txtTimeDown.Text = ""
-        If txtAutoFade.Text = key Then txtAutoFade.Text = ""
-        If txtExit.Text = key Then txtExit.Text = ""
-        If txtBump1.Text = key Then txtBump1.Text = ""
-        If txtBump2.Text = key Then txtBump2.Text = ""
-        If txtBump3.Text = key Then txtBump3.Text = ""
-        If txtBump4.Text = key Then txtBump4.Text = ""
-        If txtBump5.Text = key Then txtBump5.Text = ""
-        If txtBump6.Text = key Then txtBump6.Text = ""
-        If txtBump7.Text = key Then txtBump7.Text = ""
-        If txtBump8.Text = key Then txtBump8.Text = ""
-        If txtBump9.Text = key Then txtBump9.Text = ""
-        If txtBump10.Text = key Then txtBump10.Text = ""
-        If txtBump11.Text = key Then txtBump11.Text = ""
-        If txtBump12.Text = key Then txtBump12.Text = ""
-        If txtBump13.Text = key Then txtBump13.Text = ""
-        If txtBump14.Text = key Then txtBump14.Text = ""
-        If txtBump15.Text = key Then txtBump15.Text = ""
+        If txtBlack.Text = key Then txtBlack.Text = "" : BlackMap = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Black", "")
+        If txtPatch.Text = key Then txtPatch.Text = "" : PatchMap = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Patch", "")
+        If txtTimeUp.Text = key Then txtTimeUp.Text = "" : TimeUpMap = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "TimeUp", "")
+        If txtTimeDown.Text = key Then txtTimeDown.Text = "" : TimeDownMap = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "TimeDown", "")
+        If txtAutoFade.Text = key Then txtAutoFade.Text = "" : AutoFadeMap = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "AutoFade", "")
+        If txtExit.Text = key Then txtExit.Text = "" : ExitMap = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Exit", "")
+        If txtBump1.Text = key Then txtBump1.Text = "" : Bump1Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump1", "")
+        If txtBump2.Text = key Then txtBump2.Text = "" : Bump2Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump2", "")
+        If txtBump3.Text = key Then txtBump3.Text = "" : Bump3Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump3", "")
+        If txtBump4.Text = key Then txtBump4.Text = "" : Bump4Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump4", "")
+        If txtBump5.Text = key Then txtBump5.Text = "" : Bump5Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump5", "")
+        If txtBump6.Text = key Then txtBump6.Text = "" : Bump6Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump6", "")
+        If txtBump7.Text = key Then txtBump7.Text = "" : Bump7Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump7", "")
+        If txtBump8.Text = key Then txtBump8.Text = "" : Bump8Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump8", "")
+        If txtBump9.Text = key Then txtBump9.Text = "" : Bump9Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump9", "")
+        If txtBump10.Text = key Then txtBump10.Text = "" : Bump10Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump10", "")
+        If txtBump11.Text = key Then txtBump11.Text = "" : Bump11Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump11", "")
+        If txtBump12.Text = key Then txtBump12.Text = "" : Bump12Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump12", "")
+        If txtBump13.Text = key Then txtBump13.Text = "" : Bump13Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump13", "")
+        If txtBump14.Text = key Then txtBump14.Text = "" : Bump14Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump14", "")
+        If txtBump15.Text = key Then txtBump15.Text = "" : Bump15Map = "" : INIAccess.INIWrite(App_Path() & "Settings.ini", "Shortcuts", "Bump15", "")
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -52,10 +52,14 @@ Public Class KeyMapTests
         Start("[Shortcuts]" & vbCrLf & "Black=F1" & vbCrLf & "Patch=B, Shift" & vbCrLf)
         Press("Black", Keys.B Or Keys.Shift)
         Holds("B, Shift", "Black", f.BlackMap)
-        Assert.Equal("", Box("Patch").Text)
+        Holds("", "Patch", f.PatchMap)
 
         Press("Black", Keys.ShiftKey)
         Holds("B, Shift", "Black", f.BlackMap)
+        Press("Black", Keys.B Or Keys.Control)
+        Press("Black", Keys.ControlKey)
+        Press("Black", Keys.Menu)
+        Holds("B, Control", "Black", f.BlackMap)
     End Sub
 
     <Fact>
