@@ -15,8 +15,7 @@ Public Module INIAccess
             Dim text As String = line.Trim()
             If text.StartsWith("[") AndAlso text.EndsWith("]") Then
                 current = text.Substring(1, text.Length - 2).Trim()
-            ElseIf String.Equals(current, section, StringComparison.OrdinalIgnoreCase) AndAlso text.Contains("=") _
-                AndAlso String.Equals(text.Substring(0, text.IndexOf("=")).Trim(), key, StringComparison.OrdinalIgnoreCase) Then
+            ElseIf String.Equals(current, section, StringComparison.OrdinalIgnoreCase) AndAlso IsKeyLine(text, key) Then
                 Return text.Substring(text.IndexOf("=") + 1).Trim()
             End If
         Next
@@ -36,7 +35,7 @@ Public Module INIAccess
             Dim text As String = lines(i).Trim()
             If text.StartsWith("[") AndAlso text.EndsWith("]") Then current = text.Substring(1, text.Length - 2).Trim()
             If Not String.Equals(current, section, StringComparison.OrdinalIgnoreCase) OrElse text = "" Then Continue For
-            If text.Contains("=") AndAlso String.Equals(text.Substring(0, text.IndexOf("=")).Trim(), key, StringComparison.OrdinalIgnoreCase) Then
+            If IsKeyLine(text, key) Then
                 lines(i) = key & "=" & value
                 IO.File.WriteAllLines(file, lines)
                 Return
@@ -50,5 +49,13 @@ Public Module INIAccess
         lines.Insert(sectionEnd + 1, key & "=" & value)
         IO.File.WriteAllLines(file, lines)
     End Sub
+
+    ''' <summary>
+    ''' Whether a trimmed line is a key=value line for key, so that INIRead and INIWrite agree on
+    ''' which line holds a key.
+    ''' </summary>
+    Private Function IsKeyLine(ByVal text As String, ByVal key As String) As Boolean
+        Return text.Contains("=") AndAlso String.Equals(text.Substring(0, text.IndexOf("=")).Trim(), key, StringComparison.OrdinalIgnoreCase)
+    End Function
 
 End Module
